@@ -14,7 +14,7 @@ Public Class frmLineCounter
 		InitializeComponent()
 
 		'Add any initialization after the InitializeComponent() call
-		lvwColumnSorter = New lineCounter.colSorter()
+		lvwColumnSorter = New colSorter()
 
 		lstFiles.ListViewItemSorter = lvwColumnSorter
 
@@ -154,7 +154,7 @@ Public Class frmLineCounter
     End Sub
     '-------------------------------------------------------------------------------------------------
     Private Sub loadFileExtensions()
-        Me.txtFileExtensions.Text = "asp,js,css,cpp,c,j,vb,bas,aspx"
+        Me.txtFileExtensions.Text = ".asp,.js,.css,.cpp,.c,.j,.vb,.bas,.aspx"
     End Sub
     '-------------------------------------------------------------------------------------------------
     Private Sub mnuFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuFolder.Activate
@@ -276,7 +276,7 @@ Public Class frmLineCounter
     End Sub
 
     Private Sub mnuOpenSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuOpenSelected.Activate
-
+        Me.fileListMan.OpenSelectedItemsInShell()
     End Sub
 
     Private Sub chkFastMode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFastMode.CheckedChanged

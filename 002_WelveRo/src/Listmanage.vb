@@ -192,7 +192,7 @@ Public Class Listmanage
 		Dim extension As String
 		Dim itm As ListViewItem
 		' for each listview item
-		For Each itm In ListView.Items
+		For Each itm In New ArrayList(ListView.Items)
 			' The file name comes from the first column and its extension is reduced to lowercase
 			' without the dot, so allowed entries must look like "txt".
 			extension = IO.Path.GetExtension(itm.SubItems(0).Text)
