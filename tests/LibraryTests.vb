@@ -121,7 +121,7 @@ Public Class LibraryTests
     <InlineData("a.c", "int a;|// c|/* start|inside|end */|/* one */|x = 1; /* tail */|", False, False, 2)>
     <InlineData("a.c", "int a;|// c|/* start|inside|end */|/* one */|x = 1; /* tail */|", True, True, 7)>
     <InlineData("a.html", "<p>|<!-- a|b -->|<!-- c -->|", False, False, 2)>
-    <InlineData("a.asm", "mov a|: note|", False, False, 1)>
+    <InlineData("a.asm", "mov a|; note|", False, False, 1)>
     <InlineData("a.txt", "a|' b|", False, False, 2)>
     Public Sub CodeLineCountFollowsTheCommentRulesOfEachFileType(ByVal name As String, ByVal lines As String, ByVal countEmpty As Boolean, ByVal countComments As Boolean, ByVal expected As Integer)
         Assert.Equal(expected, FileUtilities.CodeLineCount(WriteFile(NewFolder(), name, lines), countEmpty, countComments))
@@ -146,9 +146,9 @@ Public Class LibraryTests
         extension = "x"
         StringUtilities.FixExtension(extension)
         Assert.Equal("x", extension)
-        Dim extensions = {".vb", " .CPP "}
+        Dim extensions = {".vb", " .CPP ", ""}
         StringUtilities.FixExtension(extensions)
-        Assert.Equal({"vb", "cpp"}, extensions)
+        Assert.Equal({"vb", "cpp", ""}, extensions)
     End Sub
 
     <Fact>
@@ -156,15 +156,17 @@ Public Class LibraryTests
         Assert.Equal(38, MathUtilities.getPerc(8, 3))
         Assert.Equal(33, MathUtilities.getPerc(3, 1))
         Assert.Equal(67, MathUtilities.getPerc(3, 2))
+        Assert.Equal(0, MathUtilities.getPerc(0, 0))
     End Sub
 
     <Fact>
-    Public Sub MD5GivesTheHashBytesAsAsciiText()
+    Public Sub MD5GivesTheHashBytesAsOneCharacterEach()
         Dim hash = "900150983cd24fb0d6963f7d28e17f72"
         Dim bytes(15) As Byte
         For i = 0 To 15
             bytes(i) = Convert.ToByte(hash.Substring(i * 2, 2), 16)
         Next
-        Assert.Equal(Text.Encoding.ASCII.GetString(bytes), CryptoUtilities.MD5("abc"))
+        Assert.Equal(Text.Encoding.GetEncoding("iso-8859-1").GetString(bytes), CryptoUtilities.MD5("abc"))
+        Assert.NotEqual(CryptoUtilities.MD5("?"), CryptoUtilities.MD5(ChrW(233)))
     End Sub
 End Class

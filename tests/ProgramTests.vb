@@ -88,13 +88,17 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub StartCountOnAnEmptyListSaysSo()
+    Public Sub StartCountOnAnEmptyListOrOnlyEmptyFiles()
         Using form = OpenForm()
             form.tabMain.SelectedTab = form.TabPage2
             form.ToolBar1.Items(0).PerformClick()
             Assert.Equal("There is no file in the list for count !", form.stsMain.Text)
             Assert.Same(form.tabFiles, form.tabMain.SelectedTab)
             Assert.True(form.btnCount.Enabled)
+            Drop(form, WriteFile(folder, "empty.vb", ""))
+            form.btnCount.PerformClick()
+            Assert.Equal({"%0"}, Column(form.lstFiles, 2))
+            Assert.Equal("0", form.lblCount.Text)
         End Using
     End Sub
 
@@ -116,8 +120,12 @@ Public Class ProgramTests
                 Drop(form, WriteFile(folder, name, "x"))
             Next
             form.tabMain.SelectedTab = form.TabPage2
+            form.txtFileExtensions.Text &= ","
+            Dim threads As New List(Of Integer)
+            AddHandler form.stsMain.TextChanged, Sub() threads.Add(Threading.Thread.CurrentThread.ManagedThreadId)
             form.btnFilter.PerformClick()
             WaitFor(Function() form.stsMain.Text.StartsWith("Filtered"))
+            Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, threads)
             Assert.Equal("Filtered !, Files : 4", form.stsMain.Text)
             Assert.Equal({"a.vb", "d.c", "e.cpp", "g.JS"}, Array.ConvertAll(Column(form.lstFiles, 0), AddressOf Path.GetFileName))
         End Using

@@ -72,8 +72,8 @@ Public Class frmLineCounter
             For Each PathName In Me.dlgFiles.FileNames
                 Me.addNewFile(PathName)
             Next
+            Me.stsMain.Text = "Files Added !"
         End If
-        Me.stsMain.Text = "Files Added !"
     End Sub
     '-------------------------------------------------------------------------------------------------
     Private Sub mnuCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCount.Click, old_old_mnuCount.Activate
@@ -83,8 +83,10 @@ Public Class frmLineCounter
         Dim curTime As DateTime
         Dim difTime As TimeSpan
 
-        ' The button stays disabled while the loop pumps messages with DoEvents, so a click cannot
-        ' start a second count. Both exits, the early return and the normal end, enable it again.
+        ' The button stays disabled while the loop pumps messages with DoEvents, and the menu item,
+        ' F5 and the toolbar leave here while it is, so nothing can start a second count. Both
+        ' exits, the early return and the normal end, enable it again.
+        If Not Me.btnCount.Enabled Then Exit Sub
         Me.btnCount.Enabled = False
 
         Me.tabMain.SelectedTab = Me.tabFiles
@@ -116,11 +118,12 @@ Public Class frmLineCounter
             Else
                 fLineCount = WelveRo.FileUtilities.CodeLineCount(anMyItem.Text, CountEmpty, CountComments, True, 0)
             End If
-            ' A file with zero lines keeps the "0" set by addNewFile, is not coloured and adds
-            ' nothing to the total. It still advances the progress bar below.
+            ' A file with zero lines shows "0", is not coloured and adds nothing to the total,
+            ' also when an earlier count gave it lines. It still advances the progress bar below.
+            anMyItem.SubItems.Item(1).Text = fLineCount.ToString
+            anMyItem.BackColor = Me.lstFiles.BackColor
             If fLineCount > 0 Then
                 Me.totalCount = Me.totalCount + fLineCount
-                anMyItem.SubItems.Item(1).Text = fLineCount.ToString
                 anMyItem.BackColor = System.Drawing.Color.LightPink
                 ' Repaints the pink row and status text while the count runs on the UI thread.
                 Application.DoEvents()
@@ -158,10 +161,10 @@ Public Class frmLineCounter
     End Sub
     '-------------------------------------------------------------------------------------------------
     Private Sub mnuFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuFolder.Activate
-        Me.stsMain.Text = "Please wait while files loding..."
-
-        Me.stsMain.Text = "Files loaded "
         If Me.dlgFolder.ShowDialog() = DialogResult.OK Then
+            Me.stsMain.Text = "Please wait while files loding..."
+
+            Me.stsMain.Text = "Files loaded "
             Me.recFiles(Me.dlgFolder.SelectedPath)
             Me.stsMain.Text = Format(Me.lstFiles.Items.Count, "") & " files loaded !"
         End If
@@ -252,6 +255,12 @@ Public Class frmLineCounter
         newThread.Start()
     End Sub
     Private Sub goToFilter()
+        ' Filter starts this on a new thread, which hands it to the form's own thread, the only one
+        ' that may touch the controls.
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf goToFilter))
+            Exit Sub
+        End If
         Dim FArr() As String
         FArr = Strings.Split(Me.txtFileExtensions.Text, ",")
         WelveRo.StringUtilities.FixExtension(FArr)

@@ -72,7 +72,7 @@ Public Module FileUtilities
                 ' Markup has only block comments, so the line-comment check is turned off.
                 xmlcheck = False
             Case "asm"
-                lineComments(0) = ":"
+                lineComments(0) = ";"
             Case Else
                 ' With an empty array CheckLineComments always returns False. blockComentStart
                 ' stays Nothing, which VB compares equal to String.Empty, so block checks are

@@ -9,7 +9,9 @@ Public Module MathUtilities
 	Public Function getPerc(ByVal total As Integer, ByVal count As Integer, _
 					 Optional ByVal average As Integer = 100) As Integer
 
-		' Example: total 8, count 3 gives 300 / 8 = 37.5, rounded to 38. total must not be zero.
+		' Example: total 8, count 3 gives 300 / 8 = 37.5, rounded to 38. A total of zero, such as a
+		' list of empty files, gives 0.
+		If total = 0 Then Return 0
 		Return Math.Round(Math.Floor(count * average) / total)
 	End Function
 End Module

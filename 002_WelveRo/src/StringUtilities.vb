@@ -51,9 +51,9 @@ Public Module StringUtilities
 	Public Sub FixExtension(ByRef extensions As String())
 		' lets encure extension is good
 		For i As Integer = 0 To extensions.Length - 1
-			' Each entry must be non-null and at least one character long, e.g. ".vb" becomes
-			' "vb". An empty entry makes Remove throw.
-			extensions(i) = extensions(i).Trim.Remove(0, 1).ToLower
+			' Each entry must be non-null, e.g. ".vb" becomes "vb". An entry shorter than two
+			' characters, such as the empty one after a trailing comma, is left as it is.
+			FixExtension(extensions(i))
 		Next
 	End Sub
 End Module
