@@ -63,19 +63,19 @@ Partial Class frmLineCounter
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents old_old_mnuFile As TD.SandBar.MenuBarItem
-    Friend WithEvents old_old_mnuFolder As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuAddFiles As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuCount As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuExit As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuLst As TD.SandBar.MenuBarItem
-    Friend WithEvents old_old_mnuRemSel As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuRemAll As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuSelAll As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuUnselAll As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuReverseSel As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_MenuItem3 As TD.SandBar.MenuButtonItem
-    Friend WithEvents old_old_mnuOpenSelected As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuFile As TD.SandBar.MenuBarItem
+    Friend WithEvents mnuFolder As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuAddFiles As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuCount As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuExit As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuLst As TD.SandBar.MenuBarItem
+    Friend WithEvents mnuRemSel As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuRemAll As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuSelAll As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuUnselAll As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuReverseSel As TD.SandBar.MenuButtonItem
+    Friend WithEvents MenuItem3 As TD.SandBar.MenuButtonItem
+    Friend WithEvents mnuOpenSelected As TD.SandBar.MenuButtonItem
     Friend WithEvents ToolBar1 As TD.SandBar.ToolBar
     Friend WithEvents ButtonItem1 As TD.SandBar.ButtonItem
     Friend WithEvents ilStandard As System.Windows.Forms.ImageList
@@ -136,19 +136,19 @@ Partial Class frmLineCounter
         Me.rightSandBarDock = New TD.SandBar.ToolBarContainer()
         Me.topSandBarDock = New TD.SandBar.ToolBarContainer()
         Me.MenuBar1 = New TD.SandBar.MenuBar()
-        Me.old_old_mnuFile = New TD.SandBar.MenuBarItem()
-        Me.old_old_mnuFolder = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuAddFiles = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuCount = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuExit = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuLst = New TD.SandBar.MenuBarItem()
-        Me.old_old_mnuRemSel = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuRemAll = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuSelAll = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuUnselAll = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuReverseSel = New TD.SandBar.MenuButtonItem()
-        Me.old_old_MenuItem3 = New TD.SandBar.MenuButtonItem()
-        Me.old_old_mnuOpenSelected = New TD.SandBar.MenuButtonItem()
+        Me.mnuFile = New TD.SandBar.MenuBarItem()
+        Me.mnuFolder = New TD.SandBar.MenuButtonItem()
+        Me.mnuAddFiles = New TD.SandBar.MenuButtonItem()
+        Me.mnuCount = New TD.SandBar.MenuButtonItem()
+        Me.mnuExit = New TD.SandBar.MenuButtonItem()
+        Me.mnuLst = New TD.SandBar.MenuBarItem()
+        Me.mnuRemSel = New TD.SandBar.MenuButtonItem()
+        Me.mnuRemAll = New TD.SandBar.MenuButtonItem()
+        Me.mnuSelAll = New TD.SandBar.MenuButtonItem()
+        Me.mnuUnselAll = New TD.SandBar.MenuButtonItem()
+        Me.mnuReverseSel = New TD.SandBar.MenuButtonItem()
+        Me.MenuItem3 = New TD.SandBar.MenuButtonItem()
+        Me.mnuOpenSelected = New TD.SandBar.MenuButtonItem()
         Me.ilStandard = New System.Windows.Forms.ImageList(Me.components)
         Me.ToolBar1 = New TD.SandBar.ToolBar()
         Me.ButtonItem3 = New TD.SandBar.ButtonItem()
@@ -625,7 +625,7 @@ Partial Class frmLineCounter
         'MenuBar1
         '
         Me.MenuBar1.AllowVerticalDock = False
-        Me.MenuBar1.Buttons.AddRange(New TD.SandBar.ToolbarItemBase() {Me.old_old_mnuFile, Me.old_old_mnuLst})
+        Me.MenuBar1.Buttons.AddRange(New TD.SandBar.ToolbarItemBase() {Me.mnuFile, Me.mnuLst})
         Me.MenuBar1.Guid = New System.Guid("a59155e1-c8ec-4937-87bb-ac3009bc3f43")
         Me.MenuBar1.ImageList = Me.ilStandard
         Me.MenuBar1.Location = New System.Drawing.Point(2, 0)
@@ -635,73 +635,73 @@ Partial Class frmLineCounter
         Me.MenuBar1.Size = New System.Drawing.Size(574, 24)
         Me.MenuBar1.TabIndex = 0
         '
-        'old_old_mnuFile
+        'mnuFile
         '
-        Me.old_old_mnuFile.MenuItems.AddRange(New TD.SandBar.MenuButtonItem() {Me.old_old_mnuFolder, Me.old_old_mnuAddFiles, Me.old_old_mnuCount, Me.old_old_mnuExit})
-        Me.old_old_mnuFile.Text = "&File"
+        Me.mnuFile.MenuItems.AddRange(New TD.SandBar.MenuButtonItem() {Me.mnuFolder, Me.mnuAddFiles, Me.mnuCount, Me.mnuExit})
+        Me.mnuFile.Text = "&File"
         '
-        'old_old_mnuFolder
+        'mnuFolder
         '
-        Me.old_old_mnuFolder.ImageIndex = 2
-        Me.old_old_mnuFolder.Shortcut = System.Windows.Forms.Shortcut.CtrlF
-        Me.old_old_mnuFolder.Text = "&Add Project (Folder + Subfolders + Files)"
+        Me.mnuFolder.ImageIndex = 2
+        Me.mnuFolder.Shortcut = System.Windows.Forms.Shortcut.CtrlF
+        Me.mnuFolder.Text = "&Add Project (Folder + Subfolders + Files)"
         '
-        'old_old_mnuAddFiles
+        'mnuAddFiles
         '
-        Me.old_old_mnuAddFiles.ImageIndex = 1
-        Me.old_old_mnuAddFiles.Shortcut = System.Windows.Forms.Shortcut.CtrlO
-        Me.old_old_mnuAddFiles.Text = "&Add File(s)"
+        Me.mnuAddFiles.ImageIndex = 1
+        Me.mnuAddFiles.Shortcut = System.Windows.Forms.Shortcut.CtrlO
+        Me.mnuAddFiles.Text = "&Add File(s)"
         '
-        'old_old_mnuCount
+        'mnuCount
         '
-        Me.old_old_mnuCount.ImageIndex = 4
-        Me.old_old_mnuCount.Shortcut = System.Windows.Forms.Shortcut.F5
-        Me.old_old_mnuCount.Text = "Start &Count"
+        Me.mnuCount.ImageIndex = 4
+        Me.mnuCount.Shortcut = System.Windows.Forms.Shortcut.F5
+        Me.mnuCount.Text = "Start &Count"
         '
-        'old_old_mnuExit
+        'mnuExit
         '
-        Me.old_old_mnuExit.BeginGroup = True
-        Me.old_old_mnuExit.Shortcut = System.Windows.Forms.Shortcut.AltF4
-        Me.old_old_mnuExit.Text = "E&xit"
+        Me.mnuExit.BeginGroup = True
+        Me.mnuExit.Shortcut = System.Windows.Forms.Shortcut.AltF4
+        Me.mnuExit.Text = "E&xit"
         '
-        'old_old_mnuLst
+        'mnuLst
         '
-        Me.old_old_mnuLst.MenuItems.AddRange(New TD.SandBar.MenuButtonItem() {Me.old_old_mnuRemSel, Me.old_old_mnuRemAll, Me.old_old_mnuSelAll, Me.old_old_mnuUnselAll, Me.old_old_mnuReverseSel, Me.old_old_MenuItem3, Me.old_old_mnuOpenSelected})
-        Me.old_old_mnuLst.Text = "&List"
+        Me.mnuLst.MenuItems.AddRange(New TD.SandBar.MenuButtonItem() {Me.mnuRemSel, Me.mnuRemAll, Me.mnuSelAll, Me.mnuUnselAll, Me.mnuReverseSel, Me.MenuItem3, Me.mnuOpenSelected})
+        Me.mnuLst.Text = "&List"
         '
-        'old_old_mnuRemSel
+        'mnuRemSel
         '
-        Me.old_old_mnuRemSel.Shortcut = System.Windows.Forms.Shortcut.Del
-        Me.old_old_mnuRemSel.Text = "&Remove Selected Item(s)"
+        Me.mnuRemSel.Shortcut = System.Windows.Forms.Shortcut.Del
+        Me.mnuRemSel.Text = "&Remove Selected Item(s)"
         '
-        'old_old_mnuRemAll
+        'mnuRemAll
         '
-        Me.old_old_mnuRemAll.Text = "Remove &All Item(s)"
+        Me.mnuRemAll.Text = "Remove &All Item(s)"
         '
-        'old_old_mnuSelAll
+        'mnuSelAll
         '
-        Me.old_old_mnuSelAll.BeginGroup = True
-        Me.old_old_mnuSelAll.Shortcut = System.Windows.Forms.Shortcut.CtrlA
-        Me.old_old_mnuSelAll.Text = "&Select All"
+        Me.mnuSelAll.BeginGroup = True
+        Me.mnuSelAll.Shortcut = System.Windows.Forms.Shortcut.CtrlA
+        Me.mnuSelAll.Text = "&Select All"
         '
-        'old_old_mnuUnselAll
+        'mnuUnselAll
         '
-        Me.old_old_mnuUnselAll.Text = "&UnSelect All"
+        Me.mnuUnselAll.Text = "&UnSelect All"
         '
-        'old_old_mnuReverseSel
+        'mnuReverseSel
         '
-        Me.old_old_mnuReverseSel.Shortcut = System.Windows.Forms.Shortcut.CtrlR
-        Me.old_old_mnuReverseSel.Text = "R&everse Selection"
+        Me.mnuReverseSel.Shortcut = System.Windows.Forms.Shortcut.CtrlR
+        Me.mnuReverseSel.Text = "R&everse Selection"
         '
-        'old_old_MenuItem3
+        'MenuItem3
         '
-        Me.old_old_MenuItem3.BeginGroup = True
-        Me.old_old_MenuItem3.Shortcut = System.Windows.Forms.Shortcut.CtrlF
-        Me.old_old_MenuItem3.Text = "Re&check Options and Filter List"
+        Me.MenuItem3.BeginGroup = True
+        Me.MenuItem3.Shortcut = System.Windows.Forms.Shortcut.CtrlF
+        Me.MenuItem3.Text = "Re&check Options and Filter List"
         '
-        'old_old_mnuOpenSelected
+        'mnuOpenSelected
         '
-        Me.old_old_mnuOpenSelected.Text = "&Open Selected File(s)"
+        Me.mnuOpenSelected.Text = "&Open Selected File(s)"
         '
         'ilStandard
         '
@@ -727,7 +727,7 @@ Partial Class frmLineCounter
         '
         'ButtonItem3
         '
-        Me.ButtonItem3.BuddyMenu = Me.old_old_mnuCount
+        Me.ButtonItem3.BuddyMenu = Me.mnuCount
         Me.ButtonItem3.ImageIndex = 4
         Me.ButtonItem3.Text = "Start Count"
         Me.ButtonItem3.ToolTipText = "Start Count"
@@ -735,14 +735,14 @@ Partial Class frmLineCounter
         'ButtonItem1
         '
         Me.ButtonItem1.BeginGroup = True
-        Me.ButtonItem1.BuddyMenu = Me.old_old_mnuAddFiles
+        Me.ButtonItem1.BuddyMenu = Me.mnuAddFiles
         Me.ButtonItem1.ImageIndex = 1
         Me.ButtonItem1.Text = "Add File(s)"
         Me.ButtonItem1.ToolTipText = "Add File(s)"
         '
         'ButtonItem2
         '
-        Me.ButtonItem2.BuddyMenu = Me.old_old_mnuFolder
+        Me.ButtonItem2.BuddyMenu = Me.mnuFolder
         Me.ButtonItem2.ImageIndex = 2
         Me.ButtonItem2.Text = "Add Project"
         Me.ButtonItem2.ToolTipText = "Add Project (Folder + Subfolders + Files)"

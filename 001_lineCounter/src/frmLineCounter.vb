@@ -66,7 +66,7 @@ Public Class frmLineCounter
 
 
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuAddFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuAddFiles.Activate
+    Private Sub mnuAddFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAddFiles.Activate
         If Me.dlgFiles.ShowDialog = DialogResult.OK Then
             Dim PathName As String
             For Each PathName In Me.dlgFiles.FileNames
@@ -76,7 +76,7 @@ Public Class frmLineCounter
         End If
     End Sub
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCount.Click, old_old_mnuCount.Activate
+    Private Sub mnuCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCount.Click, mnuCount.Activate
         Dim anMyItem As ListViewItem
         Dim fLineCount As Integer
         Dim mspeed As Double
@@ -160,7 +160,7 @@ Public Class frmLineCounter
         Me.txtFileExtensions.Text = ".asp,.js,.css,.cpp,.c,.j,.vb,.bas,.aspx"
     End Sub
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuFolder.Activate
+    Private Sub mnuFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFolder.Activate
         If Me.dlgFolder.ShowDialog() = DialogResult.OK Then
             Me.stsMain.Text = "Please wait while files loding..."
 
@@ -224,33 +224,33 @@ Public Class frmLineCounter
         Me.lstFiles.Sort()
     End Sub
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuSelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuSelAll.Activate
+    Private Sub mnuSelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelAll.Activate
         Me.fileListMan.SelectAll()
     End Sub
     '-------------------------------------------------------------------------------------------------
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuExit.Activate
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Activate
         Me.Close()
     End Sub
     '-------------------------------------------------------------------------------------------------
-    Private Sub mnuRemSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuRemSel.Activate
+    Private Sub mnuRemSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemSel.Activate
         Me.fileListMan.RemoveSelectedItems()
     End Sub
 
 
-    Private Sub mnuRemAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuRemAll.Activate
+    Private Sub mnuRemAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemAll.Activate
         Me.fileListMan.RemoveAllItems()
     End Sub
 
-    Private Sub mnuUnselAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuUnselAll.Activate
+    Private Sub mnuUnselAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnselAll.Activate
         Me.fileListMan.RemoveAllSelections()
     End Sub
 
-    Private Sub mnuReverseSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuReverseSel.Activate
+    Private Sub mnuReverseSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReverseSel.Activate
         Me.fileListMan.ReverseSelection()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_MenuItem3.Activate, btnFilter.Click
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Activate, btnFilter.Click
         Dim newThread As New System.Threading.Thread(AddressOf goToFilter)
         newThread.Start()
     End Sub
@@ -284,7 +284,7 @@ Public Class frmLineCounter
 
     End Sub
 
-    Private Sub mnuOpenSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles old_old_mnuOpenSelected.Activate
+    Private Sub mnuOpenSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenSelected.Activate
         Me.fileListMan.OpenSelectedItemsInShell()
     End Sub
 
