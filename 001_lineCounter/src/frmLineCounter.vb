@@ -127,12 +127,11 @@ Public Class frmLineCounter
                 anMyItem.BackColor = System.Drawing.Color.LightPink
                 ' Repaints the pink row and status text while the count runs on the UI thread.
                 Application.DoEvents()
-                Dim nowTime As DateTime = DateTime.Now
-                difTime = nowTime.Subtract(curTime)
+                difTime = DateTime.Now.Subtract(curTime)
                 ' Speed is total lines so far divided by elapsed milliseconds, rounded to two
                 ' places. For example, 5000 lines after 250 ms gives 20. A zero elapsed time
                 ' divides a Double by 0 and yields Infinity, not an exception.
-                mspeed = Math.Round((Me.totalCount / (difTime).TotalMilliseconds), 2)
+                mspeed = Math.Round(Me.totalCount / difTime.TotalMilliseconds, 2)
                 Me.stsMain.Text = "Speed : " & mspeed.ToString & " s/l."
             End If
             Me.prgMain.PerformStep()
@@ -141,16 +140,15 @@ Public Class frmLineCounter
         Me.countPerc()
         ' The item count is at least 1 here because of the empty-list check above, so this never
         ' divides by zero. The average is floored, so 1000 lines over 3 files shows 333.
-        Me.lblLP.Text = Math.Floor(CType(Me.totalCount, Double) / CType(Me.lstFiles.Items.Count, Double)).ToString
+        Me.lblLP.Text = Math.Floor(Me.totalCount / Me.lstFiles.Items.Count).ToString
 
         Me.lblCount.Text = Me.totalCount.ToString
         Me.lblTotalFiles.Text = Me.lstFiles.Items.Count.ToString
 
-        Dim nowTime2 As DateTime = DateTime.Now
-        difTime = nowTime2.Subtract(curTime)
+        difTime = DateTime.Now.Subtract(curTime)
         ' Only the Minutes and Seconds components are shown, without padding. A run of 1 h 2 min 5
         ' s shows "2:5".
-        Me.stsMain.Text = "Files : " & Me.totalCount.ToString & ", Speed : " & mspeed.ToString & ", Elapsed Time : " & CType(CType(difTime.Minutes, Integer), String) & ":" & CType(CType(difTime.Seconds, Integer), String)
+        Me.stsMain.Text = "Files : " & Me.totalCount.ToString & ", Speed : " & mspeed.ToString & ", Elapsed Time : " & CType(difTime.Minutes, String) & ":" & CType(difTime.Seconds, String)
 
         Me.btnCount.Enabled = True
 

@@ -6,10 +6,9 @@ Public Class EXTERNALClasses
         Implements IComparer
         Private ColumnToSort As Int32 = 0
         ''' <summary>
-        ''' Zero is SortOrder.None, so until Order is set every comparison returns 0 and nothing
-        ''' moves.
+        ''' Until Order is set every comparison returns 0 and nothing moves.
         ''' </summary>
-        Private OrderOfSort As SortOrder = 0
+        Private OrderOfSort As SortOrder = SortOrder.None
         Private ObjectCompare As System.Collections.CaseInsensitiveComparer
         Public Sub New()
             ObjectCompare = New System.Collections.CaseInsensitiveComparer()
