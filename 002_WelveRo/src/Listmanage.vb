@@ -70,12 +70,12 @@ Public Class Listmanage
 	''' <summary>
 	''' selects or unselects all items
 	''' </summary>
-	Private Sub ManageSelection(ByVal [remove] As Boolean)
+	Private Sub ManageSelection(ByVal selected As Boolean)
 		Dim itm As ListViewItem
 		' set selection
 		For Each itm In ListView.Items
 			' The parameter is the new Selected value: True selects and False clears.
-			itm.Selected = [remove]
+			itm.Selected = selected
 		Next
 	End Sub
 	''' <summary>
@@ -175,13 +175,13 @@ Public Class Listmanage
 	''' <summary>
 	''' unchecks, or checks all item
 	''' </summary>
-	''' <param name="remove">if check ir remove check</param>
-	Private Sub ManageChecks(ByVal [remove] As Boolean)
+	''' <param name="checked">if check ir remove check</param>
+	Private Sub ManageChecks(ByVal checked As Boolean)
 		Dim itm As ListViewItem
 		' set checks
 		For Each itm In ListView.Items
 			' True checks every item and False unchecks it.
-			itm.Checked = [remove]
+			itm.Checked = checked
 		Next
 	End Sub
 	''' <summary>

@@ -14,9 +14,9 @@ Public Module StringUtilities
 		'Any character                      Any ASCII character listed above
 		' lets conver the pattern into an array
 		Dim patternArray() As Char = pattern.ToCharArray, i As Integer
-		' This is the highest index into the pattern. The Single from Rnd() * length_ is rounded
+		' This is the highest index into the pattern. The Single from Rnd() * lastIndex is rounded
 		' to an Integer index, e.g. with 25 characters 0.99 * 24 = 23.76 picks index 24.
-		Dim length_ As Integer = patternArray.Length - 1
+		Dim lastIndex As Integer = patternArray.Length - 1
 
 		Dim sb As New System.Text.StringBuilder(length)
 		' A blank or whitespace-only pattern switches to raw character codes 0 to 255.
@@ -30,7 +30,7 @@ Public Module StringUtilities
 			For i = 0 To length - 1
 				Randomize()
 				' a pattern is there so randomly select one
-				sb.Append(patternArray(Rnd() * length_))
+				sb.Append(patternArray(Rnd() * lastIndex))
 			Next
 		End If
 
