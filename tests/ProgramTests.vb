@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>The program's jobs, through frmLineCounter as the start creates it.</summary>
+''' <summary>What the program does, through frmLineCounter as the start creates it.</summary>
 Public Class ProgramTests
     Private ReadOnly folder As String = NewFolder()
 
